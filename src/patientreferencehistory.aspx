@@ -58,6 +58,19 @@
             <div id="divrptr" style="height: auto;">
                 <asp:Repeater ID="rptPreviousPresc" runat="server">
                     <HeaderTemplate>
+                        <table id="tblReferenceHistory" width="100%" class="CommonTable">
+                            <tr class="HeadStyle">
+                                <th>Sl No</th>
+                                <th>Date</th>
+                                <th>Referred To</th>
+                                <th>Department</th>
+                                <th>Facility</th>
+                                <th>Visit Type</th>
+                                <th>Remarks</th>
+                                <th>Reply</th>
+                                <th>Admission Reason</th>
+                                <th class="DisplayNone">Closed Remarks</th>
+                            </tr>
                     </HeaderTemplate>
                     <ItemTemplate>
                         <tr id='MedRow' class='TableData' style="cursor: default;">

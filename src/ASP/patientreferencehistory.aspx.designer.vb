@@ -18,7 +18,6 @@ Namespace ASP
             MyBase.New()
             Me.AppRelativeVirtualPath = "~/EMR/PatientReferenceHistory.aspx"
             If Not __initialized Then
-                __stringResource = Me.ReadStringResource()
                 Dim dependencies(1) As String
                 dependencies(0) = "~/EMR/PatientReferenceHistory.aspx"
                 dependencies(1) = "~/EMR/PatientReferenceHistory.aspx.vb"
@@ -126,13 +125,13 @@ Namespace ASP
             parameterContainer.Controls(3).RenderControl(__w)
             __w.Write(vbCrLf & "    <script src=""../jqueryui/js/date.js"" type=""text/javascript""></script>" & vbCrLf & "    <script src=""../jqueryui/js/commonScript.js"" type=""text/javascript""></script>" & vbCrLf & "    ")
             parameterContainer.Controls(4).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 0, 354, True)
+            __w.Write(vbCrLf & "    ")
             parameterContainer.Controls(5).RenderControl(__w)
             __w.Write(vbCrLf & "    <script type=""text/javascript"" src=""../jqueryui/js/jquery.dataTables.js""></script>" & vbCrLf & "    ")
             parameterContainer.Controls(6).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 354, 1204, True)
+            __w.Write(vbCrLf & "    <script type=""text/javascript"">" & vbCrLf & vbCrLf & "        $(document).ready(function () {" & vbCrLf & vbCrLf & vbCrLf & "        });" & vbCrLf & vbCrLf & "        function ShowReferenceHisAlert(msg) {" & vbCrLf & vbCrLf & "            if (""")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("EntryFrom")))
-            Me.WriteUTF8ResourceString(__w, 1558, 677, True)
+            __w.Write(""" == ""VR"") {" & vbCrLf & "                dispAlt(msg)" & vbCrLf & "            }" & vbCrLf & "            else {" & vbCrLf & "                dispAlt(msg)" & vbCrLf & "            }" & vbCrLf & "        }" & vbCrLf & vbCrLf & vbCrLf & "    </script>" & vbCrLf & "    <style>" & vbCrLf & "        .DisplayNone" & vbCrLf & "        {" & vbCrLf & "            display:none;" & vbCrLf & "        }" & vbCrLf & "    </style>" & vbCrLf)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -171,7 +170,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control9(ByVal __ctrl As Control)
             Dim parser As IParserAccessor = __ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2235, 3103, True))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        <table id=""tblReferenceHistory"" width=""100%"" class=""CommonTable"">" & vbCrLf & "                            <tr class=""HeadStyle"">" & vbCrLf & "                                <th>Sl No</th>" & vbCrLf & "                                <th>Date</th>" & vbCrLf & "                                <th>Referred To</th>" & vbCrLf & "                                <th>Department</th>" & vbCrLf & "                                <th>Facility</th>" & vbCrLf & "                                <th>Visit Type</th>" & vbCrLf & "                                <th>Remarks</th>" & vbCrLf & "                                <th>Reply</th>" & vbCrLf & "                                <th>Admission Reason</th>" & vbCrLf & "                                <th class=""DisplayNone"">Closed Remarks</th>" & vbCrLf & "                            </tr>" & vbCrLf & "                    "))
         End Sub
 
         <DebuggerNonUserCode()>
