@@ -1,0 +1,4 @@
+// Shows a message to the user.
+function dispAlt(msg) {
+    alert(msg);
+}
