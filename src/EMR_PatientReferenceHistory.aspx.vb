@@ -7,13 +7,10 @@ Partial Class EMR_PatientReferenceHistory
     Private _genFun As New GenFunction
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If Not IsPostBack Then
-            Dim _genFun As New GenFunction
             Call Load_ReferenceHistory()
         End If
     End Sub
     Protected Sub Load_ReferenceHistory()
-        Dim _PatientBLL As PatientBLL
-        Dim _PTAYTDto As PTAYTDto
         Dim _criteria As Criteria
         Dim dtReferenceHistory As DataTable = New DataTable
         Dim _ReferenceBLL As ReferenceBLL
@@ -21,7 +18,6 @@ Partial Class EMR_PatientReferenceHistory
         Dim _settBLL As SettingsBLL
         Dim _settingDto As New HospitalSettingsDto
         _settBLL = New SettingsBLL
-        Dim DtHospital As New DataTable
         Dim _Hospital As DataTable = New DataTable
         Dim _HospitalBLL As HospitalBLL
         _HospitalBLL = New HospitalBLL
@@ -76,19 +72,9 @@ Partial Class EMR_PatientReferenceHistory
     End Sub
     Private Sub PatientDetails()
         Dim _PatientBLL As PatientBLL
-        Dim _criteria As Criteria
-        Dim _doctorBLL As DoctorBLL
-        Dim _AppointmentBLL As AppointmentBLL
         _PatientBLL = New PatientBLL
         Dim _dt As DataTable = New DataTable
-        Dim _HsptlName As String
         Dim sb As New StringBuilder
-        Dim _HospitalBLL As HospitalBLL
-        _criteria = New Criteria
-        _doctorBLL = New DoctorBLL
-        _AppointmentBLL = New AppointmentBLL
-        _HospitalBLL = New HospitalBLL
-        _HsptlName = ""
         Try
             If Len(Request("PT_NO")) > 0 Then
                 _dt = _PatientBLL.GetPatientById(Request("PT_NO"), "", "", "", "")

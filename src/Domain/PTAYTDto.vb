@@ -1,5 +1,0 @@
-Namespace Cylaza.Mediware.CAS.Domain
-    'The page only declares it.
-    Public Class PTAYTDto
-    End Class
-End Namespace
