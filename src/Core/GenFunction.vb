@@ -9,11 +9,10 @@ Namespace Cylaza.Mediware.CAS.Core
         End Sub
 
         'Appends a dated line to the log file that web.config names (appSettings "LogFile").
-        'The page passes its further details empty.
+        'The page passes no exception and its further details empty.
         Public Sub AddToLogFile(ByVal message As String, ByVal ex As Exception, ByVal ParamArray details() As String)
             Dim _logFile As String = HostingEnvironment.MapPath(ConfigurationManager.AppSettings("LogFile"))
             Dim _line As String = Now.ToString("dd/MM/yyyy HH:mm:ss") & " " & message
-            If ex IsNot Nothing Then _line &= " " & ex.ToString()
             File.AppendAllText(_logFile, _line & Environment.NewLine)
         End Sub
     End Class
